@@ -102,7 +102,7 @@ Public Class Form1
         strcurrentfile = Application.ExecutablePath + "eng.ini"
 
         ' Only the file's presence matters. Its content is never read.
-        If System.IO.Path.Exists(strcurrentfile) = True Then
+        If System.IO.File.Exists(strcurrentfile) = True Then
             EngelskaToolStripMenuItem.PerformClick()
         End If
 
@@ -550,7 +550,7 @@ Public Class Form1
         Dim strcurrentfile As String ' Filnamn med sökväg
         strcurrentfile = Application.ExecutablePath + "eng.ini"
 
-        If System.IO.Path.Exists(strcurrentfile) = True Then
+        If System.IO.File.Exists(strcurrentfile) = True Then
             System.IO.File.Delete(strcurrentfile)
         End If
 
@@ -566,7 +566,7 @@ Public Class Form1
         Dim strcurrentfile As String ' Filnamn med sökväg
         strcurrentfile = Application.ExecutablePath + "eng.ini"
 
-        If System.IO.Path.Exists(strcurrentfile) = False Then
+        If System.IO.File.Exists(strcurrentfile) = False Then
             'Open as an output file
             Dim fs As FileStream = System.IO.File.Create(strcurrentfile)
             ' Creates an empty marker and closes it at once, so no handle stays open.
