@@ -1,5 +1,3 @@
-Imports TL_KV
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
@@ -42,6 +40,18 @@ Public Class FormTests
         Finally
             IO.File.Delete(Marker)
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub DrawingsFollowTheDepths()
+        Using form = Open()
+            Dim drawn As New Drawing.Bitmap(form.Panel1.Width, form.Panel1.Height)
+            form.Panel1.DrawToBitmap(drawn, New Drawing.Rectangle(0, 0, drawn.Width, drawn.Height))
+            Assert.Equal(Drawing.Color.Black.ToArgb(), drawn.GetPixel(55, 10).ToArgb())
+            Enter(form.txtarea2, "1")
+            form.Panel1.DrawToBitmap(drawn, New Drawing.Rectangle(0, 0, drawn.Width, drawn.Height))
+            Assert.NotEqual(Drawing.Color.Black.ToArgb(), drawn.GetPixel(55, 10).ToArgb())
+        End Using
     End Sub
 
     <Fact>
@@ -160,8 +170,8 @@ Public Class FormTests
                 ' Swedish asks for a restart in a modal message box, closed here by a timer.
                 Dim closer As New Timer With {.Interval = 200}
                 AddHandler closer.Tick, Sub()
-                                            For Each open As Form In Application.OpenForms
-                                                If open IsNot form Then open.Close() : closer.Stop() : Exit For
+                                            For Each other As Form In Application.OpenForms
+                                                If other IsNot form Then other.Close() : closer.Stop() : Exit For
                                             Next
                                         End Sub
                 closer.Start()
