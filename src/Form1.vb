@@ -317,7 +317,7 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Main calculation. It takes Fs from length, then volume, taper, the three depths, width,
+    ''' Main calculation. It takes Fs from length, then taper, volume, the three depths, width,
     ''' height, speaker position and the warnings. It exits early, leaving older results in place,
     ''' when length or Fs is empty, or when length, a taper value or total SD is 0.
     ''' </summary>
@@ -358,8 +358,6 @@ Public Class Form1
             lbllådvolym.Text = "?"
             Exit Sub
         End If
-
-        lbllådvolym.Text = Math.Round(((dblarea1 * dbltotalsd + dblarea2 * dbltotalsd) / 2) * dbllängd / 1000, 1)
 
         ' Area2 becomes (width − SD1) / SD1, where SD1 = area1 × total SD / width. For example, 1
         ' × 210 / 25 = 8.4 and (25 − 8.4) / 8.4 = 1.98, shown as 2.0. The TextChanged clamp then
@@ -406,6 +404,8 @@ Public Class Form1
                 lblstigning.Text = "(1:" & Math.Round(dblarea2 / dblarea1, 1) & ")"
             End If
         End If
+
+        lbllådvolym.Text = Math.Round(((dblarea1 * dbltotalsd + dblarea2 * dbltotalsd) / 2) * dbllängd / 1000, 1)
 
         ' lådmått som beror på längd och area1 och area2 och linjens bredd
         dbltotalsd = Convert.ToDecimal(lbltotalsd.Text)

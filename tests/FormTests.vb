@@ -119,7 +119,7 @@ Public Class FormTests
         Using form = Open()
             Enter(form.txtbredd, "30")
             form.chkliksidig.Checked = True
-            Assert.Equal({"3.3", "(1:3.3)", ""}, {form.txtarea2.Text, form.lblstigning.Text, form.lblerr.Text})
+            Assert.Equal({"3.3", "(1:3.3)", "102.9", ""}, {form.txtarea2.Text, form.lblstigning.Text, form.lbllådvolym.Text, form.lblerr.Text})
             Assert.False(form.txtarea2.Enabled)
             form.chkliksidig.Checked = False
             Assert.True(form.txtarea2.Enabled)
