@@ -508,8 +508,10 @@ Public Class Form1
         End If
         Dim myPen As New Pen(Drawing.Color.Black, 2)
         e.Graphics.DrawLine(myPen, x, 10, 125, 10) 'horisontella
+        myPen.Dispose()
         myPen = New Pen(Drawing.Color.Black, 2)
         e.Graphics.DrawLine(myPen, x, 10, 62, 245)  'diagonala
+        myPen.Dispose()
     End Sub
 
 
@@ -530,8 +532,10 @@ Public Class Form1
         End If
         Dim myPen As New Pen(Drawing.Color.Black, 2)
         e.Graphics.DrawLine(myPen, x3, 10, 125, 10) 'horisontella
+        myPen.Dispose()
         myPen = New Pen(Drawing.Color.Black, 2)
         e.Graphics.DrawLine(myPen, x1, 10, 62, 245)  'diagonala
+        myPen.Dispose()
 
     End Sub
 
