@@ -630,7 +630,17 @@ Public Class Form1
 
     End Sub
     Private Sub cmdberäknalådsidor_Click(sender As Object, e As EventArgs) Handles cmdberäknalådsidor.Click
+        ' An empty, zero or unreadable thickness falls back to 19 mm, as on Enter.
+        If Not IsNumeric(txtmaterialtjocklek.Text) OrElse Val(txtmaterialtjocklek.Text) = 0 Then
+            txtmaterialtjocklek.Text = "19"
+        End If
         lblerr2.Text = ""
+
+        ' A "?" volume means cmdberäkna stopped early and the box is unknown, so the list is too.
+        If lbllådvolym.Text = "?" Then
+            txtlådsidor.Text = "?"
+            Exit Sub
+        End If
 
         ' Pitaghoras sats a^2 + b^2 = c^2    istället för att räkna höjden på trapetsen (transmissionslinjen) ..
         ' så är part1 = a , part2 = b, och c ber[ääknas så här;

@@ -141,6 +141,16 @@ Public Class FormTests
             Assert.Equal("19", form.txtmaterialtjocklek.Text)
             Assert.StartsWith("Materialtjocklek: 19 mm", form.txtlådsidor.Text)
 
+            ' The fallback holds when the list is opened again with the field left empty, and a
+            ' box left unknown by a zero length gives an unknown list.
+            form.txtmaterialtjocklek.Text = ""
+            form.btnlådsidorTL.PerformClick()
+            Assert.StartsWith("Materialtjocklek: 19 mm", form.txtlådsidor.Text)
+            form.txtlängd.Text = "0"
+            Enter(form.txtbredd, "25")
+            form.btnlådsidorTL.PerformClick()
+            Assert.Equal("?", form.txtlådsidor.Text)
+
             form.cmdstänglådsidor.PerformClick()
             Assert.False(form.boxlådsidor.Visible)
         End Using
