@@ -319,7 +319,7 @@ Public Class Form1
     ''' <summary>
     ''' Main calculation. It takes Fs from length, then taper, volume, the three depths, width,
     ''' height, speaker position and the warnings. It exits early, leaving older results in place,
-    ''' when length or Fs is empty, or when length, a taper value or total SD is 0.
+    ''' when length or Fs is empty, or when length, a taper value, total SD or the width is 0.
     ''' </summary>
     Private Sub cmdberäkna_Click(sender As Object, e As EventArgs) Handles cmdberäkna.Click
 
@@ -353,8 +353,9 @@ Public Class Form1
         dblarea2 = Convert.ToDecimal(txtarea2.Text)
         dbltotalsd = Convert.ToDecimal(lbltotalsd.Text)
         dbllängd = Convert.ToDecimal(txtlängd.Text)
+        dbllådbredd = Convert.ToDecimal(txtbredd.Text)
 
-        If dblarea1 = 0 Or dblarea2 = 0 Or dbltotalsd = 0 Then
+        If dblarea1 = 0 Or dblarea2 = 0 Or dbltotalsd = 0 Or dbllådbredd = 0 Then
             lbllådvolym.Text = "?"
             Exit Sub
         End If

@@ -111,6 +111,10 @@ Public Class FormTests
             Assert.Equal({"30", "7", ""}, {form.lblbredd.Text, form.lbldjup3.Text, form.lblerr.Text})
             Enter(form.txtbredd, "15")
             Assert.Equal("Varning: Lådans bredd är mindre än 20.4 cm. Får elementet plats?", form.lblerr.Text)
+
+            ' An empty width leaves the box unknown rather than dividing the depth by zero.
+            Enter(form.txtbredd, "")
+            Assert.Equal({"?", "14"}, {form.lbllådvolym.Text, form.lbldjup3.Text})
         End Using
     End Sub
 
