@@ -631,7 +631,7 @@ Public Class Form1
 
     End Sub
     Private Sub cmdberäknalådsidor_Click(sender As Object, e As EventArgs) Handles cmdberäknalådsidor.Click
-        ' An empty, zero or unreadable thickness falls back to 19 mm, as on Enter.
+        ' An empty, zero or unreadable thickness falls back to 19 mm before the list is built.
         If Not IsNumeric(txtmaterialtjocklek.Text) OrElse Val(txtmaterialtjocklek.Text) = 0 Then
             txtmaterialtjocklek.Text = "19"
         End If
@@ -764,10 +764,6 @@ Public Class Form1
 
     Private Sub txtmaterialtjocklek_KeyDown(sender As Object, e As KeyEventArgs) Handles txtmaterialtjocklek.KeyDown
         If e.KeyCode = Keys.Enter Then
-            ' An empty or zero thickness falls back to 19 mm before the list is built.
-            If Val(txtmaterialtjocklek.Text) = 0 Then
-                txtmaterialtjocklek.Text = "19"
-            End If
             cmdberäknalådsidor.PerformClick()
         End If
     End Sub
