@@ -125,8 +125,6 @@ Public Class Form1
             Dim dbllängd As Double
             Dim dblarea1 As Double
             Dim dblarea2 As Double
-            Dim dblfs As Double
-            Dim dblsd As Double
             Dim dbltotalsd As Double
 
             ' Under On Error Resume Next a failed parse leaves the local at 0, so unparseable text
@@ -166,7 +164,6 @@ Public Class Form1
         If e.KeyCode = Keys.Enter Then
             On Error Resume Next
             Dim dblfs As Double
-            Dim dblsd As Double
             Dim dbllängd As Double
             Dim dblarea1 As Double
             Dim dblarea2 As Double
@@ -326,10 +323,8 @@ Public Class Form1
         On Error Resume Next
         Dim dblarea1 As Double
         Dim dblarea2 As Double
-        Dim dblsd As Object
         Dim dbltotalsd As Double
         Dim dbllängd As Double
-        Dim dblfs As Double
         Dim dbllådbredd As Double
 
         lblerr.Text = ""
@@ -364,16 +359,9 @@ Public Class Form1
         ' × 210 / 25 = 8.4 and (25 − 8.4) / 8.4 = 1.98, shown as 2.0. The TextChanged clamp then
         ' raises any result below 1 to 1.
         If chkliksidig.Checked = True Then
-            ' Beräkna arean
-            dblsd = Convert.ToDecimal(txtsd.Text) / 3.1416
-
-            Dim sqrsd As Object = Math.Sqrt(dblsd)
-
             ' Linjens bredd
             Dim dblbredd As Object = Convert.ToDecimal(txtbredd.Text)
             txtbredd.Text = Math.Round(dblbredd, 1)
-
-            Dim dblarea2a As Object = dblbredd * dblbredd
 
             ' Beräkna arean1
             If txtarea1.Text = "" Then
@@ -675,7 +663,6 @@ Public Class Form1
 
 
         Dim MyStr As String
-        Dim tjocklek As Object
         Dim engelska As Boolean
         If chkeng.Checked = True Then
             engelska = True
@@ -726,10 +713,6 @@ Public Class Form1
         ' × 0.45 = 0.86. The English text shows the max in lb and the Swedish text shows the min
         ' in kg.
         dampeningmin = (dampeningmax * 0.45)
-
-        Dim MinOz As Object
-        Dim Lbs As Object
-        Dim MaxOz As Object
 
 
         If engelska Then
